@@ -14,14 +14,15 @@ mkdir -p "$run"
 
 # PostgreSQL: the system cluster, a login and a database for the screen, the schema on first start.
 service postgresql start >/dev/null
-for i in $(seq 1 30); do su postgres -c "pg_isready -q -h 127.0.0.1" && break; sleep 1; done
-pg() { su postgres -c "psql -v ON_ERROR_STOP=1 -qtA $*"; }
-[ "$(pg "-c \"SELECT 1 FROM pg_roles WHERE rolname = 'labresult'\"")" = 1 ] ||
-  pg "-c \"CREATE ROLE labresult LOGIN PASSWORD 'labresult'\""
-[ "$(pg "-c \"SELECT 1 FROM pg_database WHERE datname = 'labresult'\"")" = 1 ] ||
-  pg "-c \"CREATE DATABASE labresult OWNER labresult\""
-if [ "$(PGPASSWORD=labresult psql -h 127.0.0.1 -U labresult -d labresult -qtA -c "SELECT to_regclass('testresult') IS NOT NULL")" != t ]; then
-  PGPASSWORD=labresult psql -h 127.0.0.1 -U labresult -d labresult -q -v ON_ERROR_STOP=1 -f db/schema.sql
+for i in $(seq 1 30); do pg_isready -q -h 127.0.0.1 && break; sleep 1; done
+admin() { (cd / && su postgres -c "psql -qtA -v ON_ERROR_STOP=1"); }
+echo "SELECT 1 FROM pg_roles WHERE rolname = 'labresult'" | admin | grep -q 1 ||
+  echo "CREATE ROLE labresult LOGIN PASSWORD 'labresult'" | admin
+echo "SELECT 1 FROM pg_database WHERE datname = 'labresult'" | admin | grep -q 1 ||
+  echo "CREATE DATABASE labresult OWNER labresult" | admin
+export PGPASSWORD=labresult
+if [ "$(psql -h 127.0.0.1 -U labresult -d labresult -qtA -c "SELECT to_regclass('testresult') IS NOT NULL")" != t ]; then
+  psql -h 127.0.0.1 -U labresult -d labresult -q -v ON_ERROR_STOP=1 -f db/schema.sql
 fi
 
 # Build: the page's assembly and the stand-ins land in src/bin/.
@@ -73,5 +74,11 @@ echo "Lab Result Entry :: Cytology: $url?BmcSlno=…&bmcCnt=…&Mainpro=…&Subp
 if [ "${1:-}" = test ]; then
   dotnet build -nologo -v q tests/Tests.vbproj
   export LAB_URL="http://127.0.0.1:$HTTP_PORT"
-  mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe" tests/bin/Tests.dll
+  set +e
+  mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Tests.dll | tee "$run/tests.log"
+  status=${PIPESTATUS[0]}
+  set -e
+  sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\),.*/\1 \2 \3/p' "$run/tests.log" |
+    awk '{ print $1 - $2 - $3 " passed, " $2 + $3 " failed" }'
+  exit "$status"
 fi
