@@ -17,12 +17,9 @@ Public Class GenFunction
     ''' <summary>Appends a dated line with the message and the exception to the site's error log.</summary>
     Public Sub AddToLogFile(ByVal message As String, ByVal ex As Exception, ByVal userCode As String, ByVal moduleName As String)
         Dim folder As String = HostingEnvironment.MapPath("~/App_Data")
-        If folder Is Nothing Then
-            folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "App_Data")
-        End If
         Directory.CreateDirectory(folder)
         File.AppendAllText(Path.Combine(folder, "ErrorLog.txt"),
-                           DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & userCode & " " & moduleName & " " & message & " " & If(ex Is Nothing, "", ex.ToString()) & Environment.NewLine)
+                           DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") & " " & userCode & " " & moduleName & " " & message & " " & ex.ToString() & Environment.NewLine)
     End Sub
 
     ''' <summary>Registers a client script on the page, in full and partial page updates alike.</summary>
