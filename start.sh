@@ -78,7 +78,7 @@ if [ "${1:-}" = test ]; then
   mono "$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Tests.dll | tee "$run/tests.log"
   status=${PIPESTATUS[0]}
   set -e
-  sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\),.*/\1 \2 \3/p' "$run/tests.log" |
-    awk '{ print $1 - $2 - $3 " passed, " $2 + $3 " failed" }'
+  sed -n 's/.*Total: \([0-9]*\), Errors: \([0-9]*\), Failed: \([0-9]*\), Skipped: \([0-9]*\),.*/\1 \2 \3 \4/p' "$run/tests.log" |
+    awk '{ print $1 - $2 - $3 - $4 " passed, " $2 + $3 " failed, " $4 " skipped" }'
   exit "$status"
 fi

@@ -8,6 +8,11 @@ Public Class ScreenTests
     Private ReadOnly screen As New Screen
     Private Const Save As String = "btnTempSave"
 
+    ''' <summary>The last of the page's scripts that enable or disable Print.</summary>
+    Private Function LastPrintScript() As String
+        Return screen.Html.Substring(screen.Html.LastIndexOf("$('#btnPrint')"))
+    End Function
+
     <Fact>
     Public Sub WithoutASessionTheScreenSendsToSignInAndBack()
         Dim bill As New Bill
@@ -87,11 +92,13 @@ Public Class ScreenTests
 
         screen.PostBack(Save, "", "chkHideResult", "on")
         Assert.Equal("Y", bill.Line()("tsc_resulthide"))
+        Assert.StartsWith("$('#btnPrint').attr('disabled','disabled');", LastPrintScript())
         screen.PostBack("__EVENTTARGET", "btnPrint")
         Assert.Contains("ShowError('Warning','Sorry you have no permission to view hidden or blocked results ');", screen.Html)
 
         LabData.Exec("INSERT INTO usermenu VALUES (@p0, @p1, 'LR', 'ALLOW_TO_VIEW_HIDDEN_RESU')", bill.Ho, bill.User)
         screen.Open(bill)
+        Assert.StartsWith("$('#btnPrint').removeAttr('disabled');", LastPrintScript())
         screen.PostBack("__EVENTTARGET", "btnPrint")
         Assert.Contains("PrintPreview('ResultPrintPreview.aspx?Page=ResultPrint');", screen.Html)
         screen.Get("/LabResult/ResultPrintPreview.aspx?Page=ResultPrint")
