@@ -71,14 +71,28 @@ Public Class ScreenTests
     End Sub
 
     <Fact>
+    Public Sub SavingStoresTheTechnicianPickedInDoneBy()
+        Dim bill As New Bill("ALLOW_LABTECH_CHANGE")
+        LabData.Exec("INSERT INTO labtechnician VALUES (@p0, @p1, NULL)", "LU" & bill.Id, "Meera Nair " & bill.Id)
+        screen.Open(bill)
+        screen.PostBack(Save, "", "txtDoneBy", "Meera Nair " & bill.Id, "hdnLabTechCode", "LU" & bill.Id, "hdnLabTechName", "Meera Nair " & bill.Id)
+        Assert.Contains("ShowSuccess();", screen.Html)
+        Assert.Equal("LU" & bill.Id, bill.Results().Rows(0)("cyc_done"))
+        screen.Open(bill)
+        Assert.Equal({"Meera Nair " & bill.Id, "LU" & bill.Id}, {screen.Value("txtDoneBy"), screen.Value("hdnLabTechCode")})
+    End Sub
+
+    <Fact>
     Public Sub SaveIsRefusedWithoutATechnicianOrOnAVerifiedLine()
         Dim bill As New Bill("ALLOW_LABTECH_CHANGE")
         screen.Open(bill)
         screen.PostBack(Save, "", "txtDoneBy", "")
         Assert.Contains("ShowError('Warning','Lab Technician cannot be blank');", screen.Html)
+        screen.PostBack(Save, "", "txtDoneBy", "Nobody", "hdnLabTechCode", "")
+        Assert.Contains("ShowError('Warning','Unable to identify lab technician');", screen.Html)
 
         bill.SetLine("V")
-        screen.PostBack(Save, "", "txtDoneBy", "Ravi Kumar")
+        screen.PostBack(Save, "", "txtDoneBy", "Ravi Kumar", "hdnLabTechCode", bill.Tech)
         Assert.Contains("ShowError('Warning','Cannot save the result, PAP is already verified ');", screen.Html)
         Assert.Equal(0, bill.Results().Rows.Count)
     End Sub
