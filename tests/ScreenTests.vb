@@ -73,13 +73,14 @@ Public Class ScreenTests
     <Fact>
     Public Sub SavingStoresTheTechnicianPickedInDoneBy()
         Dim bill As New Bill("ALLOW_LABTECH_CHANGE")
-        LabData.Exec("INSERT INTO labtechnician VALUES (@p0, @p1, NULL)", "LU" & bill.Id, "Meera Nair " & bill.Id)
+        Dim code As String = "LU" & bill.Id, name As String = "Meera Nair " & bill.Id
+        LabData.Exec("INSERT INTO labtechnician VALUES (@p0, @p1, NULL)", code, name)
         screen.Open(bill)
-        screen.PostBack(Save, "", "txtDoneBy", "Meera Nair " & bill.Id, "hdnLabTechCode", "LU" & bill.Id, "hdnLabTechName", "Meera Nair " & bill.Id)
+        screen.PostBack(Save, "", "txtDoneBy", name, "hdnLabTechCode", code, "hdnLabTechName", name)
         Assert.Contains("ShowSuccess();", screen.Html)
-        Assert.Equal("LU" & bill.Id, bill.Results().Rows(0)("cyc_done"))
+        Assert.Equal(code, bill.Results().Rows(0)("cyc_done"))
         screen.Open(bill)
-        Assert.Equal({"Meera Nair " & bill.Id, "LU" & bill.Id}, {screen.Value("txtDoneBy"), screen.Value("hdnLabTechCode")})
+        Assert.Equal({name, code}, {screen.Value("txtDoneBy"), screen.Value("hdnLabTechCode")})
     End Sub
 
     <Fact>
