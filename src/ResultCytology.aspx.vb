@@ -57,7 +57,7 @@ Partial Public Class LabResult_ResultCytology
                     drColl = New DataTable
                     drColl = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetHeaderDetailsForResultScreen(hdnBillBookNo.Value.Trim)
                     If drColl.Rows.Count > 0 Then
-                        If Not IsNothing(drColl.Rows(0)("BMC_IPOP")) AndAlso drColl.Rows(0)("BMC_IPOP").Trim.Length > 0 Then
+                        If Not IsDBNull(drColl.Rows(0)("BMC_IPOP")) AndAlso drColl.Rows(0)("BMC_IPOP").Trim.Length > 0 Then
                             Select Case drColl.Rows(0)("BMC_IPOP").Trim
                                 Case "I"
                                     DivpatType.Attributes.Add("class", "IP Legend")
@@ -82,7 +82,7 @@ Partial Public Class LabResult_ResultCytology
                         If Not IsDBNull(drColl.Rows(0)("PatientName")) Then
                             patientName = drColl.Rows(0)("PatientName").ToString.Trim
                             divLgnd.InnerHtml = vbNullString
-                            If Len(Request("ptType").Trim) > 0 Then
+                            If Len(Trim(Request("ptType"))) > 0 Then
                                 If Request("ptType").Trim.ToLower = "vip" Then
                                     divLgnd.InnerHtml = "<div class='" + "vipStyle Legend " + "'>VIP</div>"
                                     chkHideResult.Checked = True
@@ -700,7 +700,7 @@ Partial Public Class LabResult_ResultCytology
                 ConfirmWhetherEligibleToViewPreview()
             Else
                 chkHideResult.Checked = False
-                If Request("ptType").Trim.ToLower = "vip" Or Request("ptType").Trim.ToLower = "vvip" Then
+                If Trim(Request("ptType")).ToLower = "vip" Or Trim(Request("ptType")).ToLower = "vvip" Then
                     chkHideResult.Checked = True
                     ConfirmWhetherEligibleToViewPreview()
                 End If
@@ -860,7 +860,7 @@ Partial Public Class LabResult_ResultCytology
             resDTO.OuCode = hdnOutletCode.Value.Trim
             resDTO.EntryDate = Date.Now
             resDTO.BillNo = hdnBillBookNo.Value.Trim
-            resDTO.UserCode = hdnUserCode.Value.Trim
+            resDTO.UserCode = Session("UserCode").ToString.Trim
             resDTO.PdCode = hdnTestGroup.Value.Trim
             resDTO.PdSubCode = hdnTestCode.Value.Trim
             resDTO.BmcCnt = hdnBillNo.Value.Trim

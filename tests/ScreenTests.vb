@@ -76,11 +76,23 @@ Public Class ScreenTests
         Dim code As String = "LU" & bill.Id, name As String = "Meera Nair " & bill.Id
         LabData.Exec("INSERT INTO labtechnician VALUES (@p0, @p1, NULL)", code, name)
         screen.Open(bill)
-        screen.PostBack(Save, "", "txtDoneBy", name, "hdnLabTechCode", code, "hdnLabTechName", name)
+        screen.PostBack(Save, "", "txtDoneBy", name, "hdnLabTechCode", code, "hdnLabTechName", name, "hdnUserCode", "U" & code)
         Assert.Contains("ShowSuccess();", screen.Html)
-        Assert.Equal(code, bill.Results().Rows(0)("cyc_done"))
+        Assert.Equal({code, bill.User}, {bill.Results().Rows(0)("cyc_done"), bill.Results().Rows(0)("cyc_user")})
         screen.Open(bill)
         Assert.Equal({name, code}, {screen.Value("txtDoneBy"), screen.Value("hdnLabTechCode")})
+    End Sub
+
+    <Fact>
+    Public Sub WithoutAPatientTypeTheScreenOpensAndSaves()
+        Dim bill As New Bill
+        screen.Open(bill)
+        screen.Url = Screen.PathOf(bill).Replace("&ptType=", "")
+        screen.Get(screen.Url)
+        Assert.Contains(">Anna Thomas</div>", screen.Html)
+        screen.PostBack(Save, "")
+        Assert.Contains("ShowSuccess();", screen.Html)
+        Assert.Equal("U", screen.Value("hdnRequiredAction"))
     End Sub
 
     <Fact>
