@@ -814,7 +814,7 @@ Partial Public Class LabResult_ResultCytology
                 resDTO.NonNeoplasticRadiation = "Y"
             End If
             If chkIUCD.Checked Then
-                resDTO.NonNeoplasticLucd = "Y"
+                resDTO.NonNeoplasticIucd = "Y"
             End If
             If chkAtrophy.Checked Then
                 resDTO.NonNeoplasticAtrophy = "Y"

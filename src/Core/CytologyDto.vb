@@ -34,7 +34,7 @@ Namespace Cylaza.Mediware.CAS.Core
         Public Property NonNeoplasticReactive As String = "N"
         Public Property NonNeoplasticInflamation As String = "N"
         Public Property NonNeoplasticRadiation As String = "N"
-        Public Property NonNeoplasticLucd As String = "N"
+        Public Property NonNeoplasticIucd As String = "N"
         Public Property NonNeoplasticAtrophy As String = "N"
         Public Property NonNeoplasticHysterectomy As String = "N"
         Public Property DiagnosisNegative As String = "N"

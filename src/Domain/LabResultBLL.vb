@@ -89,7 +89,7 @@ Namespace Cylaza.Mediware.CAS.Domain
                 {"cyc_reactive", result.NonNeoplasticReactive},
                 {"cyc_inflamation", result.NonNeoplasticInflamation},
                 {"cyc_radiation", result.NonNeoplasticRadiation},
-                {"cyc_iucd", result.NonNeoplasticLucd},
+                {"cyc_iucd", result.NonNeoplasticIucd},
                 {"cyc_atrophy", result.NonNeoplasticAtrophy},
                 {"cyc_hysterectomy", result.NonNeoplasticHysterectomy},
                 {"cyc_cat_diagnosis", result.DiagnosisNegative},
