@@ -36,10 +36,8 @@ Partial Public Class LabResult_ResultCytology
                         LBLtest.Text &= "Test Name : "
                     End If
 
-                    drColl = New DataTable
                     patientName = ""
 
-                    drColl = New DataTable
                     drColl = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetSampleAndWorkNum(hdnBillBookNo.Value.Trim, hdnBillNo.Value.Trim, hdnTestCode.Value.Trim, hdnTestGroup.Value.Trim)
 
                     If drColl.Rows.Count > 0 Then
@@ -54,7 +52,6 @@ Partial Public Class LabResult_ResultCytology
 
                     End If
 
-                    drColl = New DataTable
                     drColl = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetHeaderDetailsForResultScreen(hdnBillBookNo.Value.Trim)
                     If drColl.Rows.Count > 0 Then
                         If Not IsDBNull(drColl.Rows(0)("BMC_IPOP")) AndAlso drColl.Rows(0)("BMC_IPOP").Trim.Length > 0 Then
@@ -104,7 +101,6 @@ Partial Public Class LabResult_ResultCytology
                         End If
 
                         Dim patientAge As String = ""
-                        Dim sexName As String
                         Dim patSex As String
                         Select Case drColl.Rows(0)("PatientSexName")
                             Case "M"
@@ -128,7 +124,6 @@ Partial Public Class LabResult_ResultCytology
                         If Not IsDBNull(drColl.Rows(0)("PTN_DAYAGE")) AndAlso drColl.Rows(0)("PTN_DAYAGE") > 0 Then
                             patientAge = patientAge + drColl.Rows(0)("PTN_DAYAGE").ToString + "D"
                         End If
-                        sexName = ""
 
                         If Not IsDBNull(drColl.Rows(0)("PatientAge")) Then
                             DivAge.InnerText = patientAge
@@ -163,7 +158,6 @@ Partial Public Class LabResult_ResultCytology
                     Else
                         txtDoneBy.Disabled = True
                     End If
-                    cnt = 0
                     cnt = CType(ViewState("Rights"), DataTable).Select("CMENU_UNIQUEID='PROVI_RESULTMARK_INENTRY'").Count
                     If cnt > 0 Then
                         chkProvisionalResult.Attributes.Remove("disabled")
@@ -181,18 +175,14 @@ Partial Public Class LabResult_ResultCytology
 
     Private Sub LoadRights()
         Dim _MenuBLL As Cylaza.Mediware.CAS.Domain.MenuBLL = New Cylaza.Mediware.CAS.Domain.MenuBLL()
-        Dim dtMenuAccess As New DataTable
+        Dim dtMenuAccess As DataTable
         dtMenuAccess = _MenuBLL.GetUserMenuData(Session("HoCode"), Session("UserCode"), Session("UserName"), "LR", "S", "")
         ViewState("Rights") = dtMenuAccess
 
-        Dim validation As Cylaza.Mediware.CAS.Core.LABParameterSettingDTO = New Cylaza.Mediware.CAS.Core.LABParameterSettingDTO
+        Dim validation As Cylaza.Mediware.CAS.Core.LABParameterSettingDTO
         Dim resBC As New Cylaza.Mediware.CAS.Domain.LabResultBLL
-        Dim objGenFunction As New GenFunction
 
-        Dim strScript As New System.Text.StringBuilder
-        Dim volFlag As String
-        volFlag = ""
-        objGenFunction.CheckSession()
+        objGenFun.CheckSession()
         validation = resBC.GetLabParameter(Session("HoCode"), Session("LbCode"))
         Dim necessaryVal_wrklistNo As Char
         necessaryVal_wrklistNo = validation.WorkListRequired
@@ -219,7 +209,6 @@ Partial Public Class LabResult_ResultCytology
 
     Public Sub LoadPreviousDataIfExists()
         Dim dt As DataTable
-        dt = New DataTable
         dt = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetExistingCytologyResult(hdnBillBookNo.Value.Trim, hdnBillNo.Value.Trim, hdnTestCode.Value.Trim)
         If dt.Rows.Count > 0 Then
             Me.RunScript("$('#btnPrint').removeAttr('disabled');", True)
@@ -231,7 +220,7 @@ Partial Public Class LabResult_ResultCytology
                 Throw New Exception("Unable to filter serial code")
             End If
 
-            If Not IsDBNull(dt.Rows(0)("LTC_DESC")) AndAlso Not IsDBNull(dt.Rows(0)("LTC_DESC")) Then
+            If Not IsDBNull(dt.Rows(0)("LTC_DESC")) Then
                 txtDoneBy.Value = dt.Rows(0)("LTC_DESC")
                 hdnLabTechName.Value = dt.Rows(0)("LTC_DESC")
                 hdnLabTechCode.Value = dt.Rows(0)("CYC_DONE")
@@ -678,7 +667,7 @@ Partial Public Class LabResult_ResultCytology
             hdnRequiredAction.Value = "I"
 
             Me.RunScript("$('#btnPrint').attr('disabled','disabled');", True)
-            Dim dtLabTech As New DataTable
+            Dim dtLabTech As DataTable
             dtLabTech = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetDefaultLabTechnician(hdnUserCode.Value)
             If dtLabTech.Rows.Count > 0 Then
                 txtDoneBy.Value = dtLabTech.Rows(0)("LTC_DESC")
@@ -686,7 +675,6 @@ Partial Public Class LabResult_ResultCytology
                 hdnLabTechCode.Value = dtLabTech.Rows(0)("LT_CODE")
             End If
         End If
-        dt = New DataTable
         dt = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetProvionalAndHideStatus(hdnBillBookNo.Value.Trim, hdnBillNo.Value.Trim, hdnTestCode.Value.Trim, hdnTestGroup.Value.Trim)
 
         If dt.Rows.Count > 0 Then
@@ -881,7 +869,6 @@ Partial Public Class LabResult_ResultCytology
                 RunScript("ShowSuccess();", False)
                 LoadPreviousDataIfExists()
             ElseIf resultDTO.ReturnStatus = "C" Then
-                Dim objGenFun As New GenFunction
                 objGenFun.RunScript(Me, "ShowError('Warning','Cannot save the result, " + resultDTO.ReturnRemark + " is already verified ');", True)
             Else
                 Throw New Exception("Save Failed")
@@ -943,15 +930,13 @@ Partial Public Class LabResult_ResultCytology
     End Function
 
     Protected Sub btnPrint_ServerClick(sender As Object, e As EventArgs) Handles btnPrint.ServerClick
-        Dim objGenFun As New GenFunction
         Try
             Dim printTable As New DataTable
             Dim objResultBLL = New Cylaza.Mediware.CAS.Domain.LabResultBLL()
-            Dim dtShowForPrint As New DataTable
+            Dim dtShowForPrint As DataTable
             dtShowForPrint = objResultBLL.GetResultVerification("", HttpContext.Current.Session("lbCode"), " and TESTRESULT.PDC_TESTREPTYPE in ('T') and testresult.TSC_PDCODESUB='" + Replace(hdnTestCode.Value.Trim, "'", "''") + "' and testresult.BMC_CNT='" + Replace(Request("bmcCnt"), "'", "''") + "'", HttpContext.Current.Session("HoCode"), Request("BmcSlno"), "", False, False, False)
             If dtShowForPrint.Rows.Count > 0 Then
                 Dim hidCnt As Integer = 0
-                hidCnt = 0
                 hidCnt = CType(ViewState("Rights"), DataTable).Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count
                 Dim row As DataRow
 
@@ -1029,14 +1014,11 @@ Partial Public Class LabResult_ResultCytology
     End Sub
 
     Protected Sub btnViewpreResult_ServerClick(sender As Object, e As EventArgs) Handles btnViewpreResult.ServerClick
-        Dim objGenFun As New GenFunction
         Try
             Dim billBookNum As String = Request("BmcSlno")
-            Dim table As New Table
             Dim menuDt As DataTable
             menuDt = New Cylaza.Mediware.CAS.Domain.MenuBLL().GetUserMenuData(HttpContext.Current.Session("HoCode"), HttpContext.Current.Session("UserCode"), HttpContext.Current.Session("UserName"), "LR", "S", "")
             Dim hiddernCount As Integer
-            hiddernCount = 0
             hiddernCount = menuDt.Select("CMENU_UNIQUEID='ALLOW_TO_VIEW_HIDDEN_RESU'").Count
             Dim printTable As New DataTable
             printTable.Columns.Add("BmcSlno")
@@ -1047,7 +1029,7 @@ Partial Public Class LabResult_ResultCytology
             printTable.Columns.Add("REPTYPE")
             printTable.Columns.Add("PGCODE")
             printTable.Columns.Add("SMC_SLNO")
-            Dim dtResult As New DataTable
+            Dim dtResult As DataTable
             dtResult = New Cylaza.Mediware.CAS.Domain.LabResultBLL().GetSelectedResultForTempPrint(billBookNum)
             Dim row As DataRow
             For Each dr In dtResult.Rows
